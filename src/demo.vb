@@ -175,6 +175,7 @@ Public Class demo
             Dim myForm As New Form1
             Me.Hide()
             myForm.ShowDialog()
+            Me.Close()
         End If
 
     End Sub

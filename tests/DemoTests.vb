@@ -69,7 +69,7 @@ Public Class DemoTests
     End Sub
 
     <Fact>
-    Public Sub ContinueOpensMainWindow()
+    Public Sub ContinueOpensMainWindowAndClosesWithIt()
         Dim opened As Boolean = False
         ShowWithExpiry(Date.Today.AddDays(30))
         ' ShowDialog blocks, so the main window is closed from a call queued before it opens.
@@ -82,5 +82,6 @@ Public Class DemoTests
         CType(frm.Controls("btnC"), Button).PerformClick()
 
         Assert.True(opened)
+        Assert.True(frm.IsDisposed)
     End Sub
 End Class
